@@ -407,12 +407,14 @@ Partial Public Class FormMain
             ' reread.
             If Not FileE Then
                 If Selected > 0 Then
+                    ' A copy leaves the input folder unchanged, so no reread is needed. The reread
+                    ' comes before the count, since refilling the grid makes its first cell current
+                    ' under Mono, and CellEnter then clears the status line.
+                    If FileOp <> 2 Then ReadFolder()
                     LabelStatus.Text = Selected & Line
                     ' Both toggles are reset so the next select-all or select-marked checks rows.
                     Sel = True
                     SelMarked = True
-                    ' A copy leaves the input folder unchanged, so no reread is needed.
-                    If FileOp <> 2 Then ReadFolder()
                 Else
                     LabelStatus.Text = "No files selected"
                 End If
