@@ -1,0 +1,84 @@
+Imports System.Threading
+Imports AstroPhotoRename
+Imports Settings = AstroPhotoRename.My.MySettings
+
+''' <summary>
+''' Runs each test on a thread of its own, as the program's UI thread, so that My.Forms gives it a
+''' new FormMain and the forms it opens, all disposed when the test ends.
+''' </summary>
+Module Ui
+
+    Sub Run(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    For Each p As Configuration.SettingsProperty In Settings.Default.Properties
+                                        Settings.Default(p.Name) = ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(CStr(p.DefaultValue))
+                                    Next
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                Finally
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        f.Dispose()
+                                    Next
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+    End Sub
+
+    ''' <summary>
+    ''' FormMain as the program makes it, shown so that FormMain_Load runs on the settings that the
+    ''' test has set, saved first as an earlier run would have left them.
+    ''' </summary>
+    Function ShowMain() As FormMain
+        Settings.Default.Save()
+        Dim f As FormMain = AstroPhotoRename.My.MyProject.Forms.FormMain
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>A new folder holding empty files of these names.</summary>
+    Function Folder(ByVal ParamArray names() As String) As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "apr-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        For Each n In names
+            File.WriteAllText(Path.Combine(d, n), "")
+        Next
+        Return d
+    End Function
+
+    ''' <summary>A control of FormMain that it keeps private, found by its name.</summary>
+    Function Find(ByVal f As FormMain, ByVal name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Calls one of FormMain's private handlers.</summary>
+    Sub Handler(ByVal f As FormMain, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        GetType(FormMain).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, New Object() {f, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action, answers the message box that it shows with the button of this caption, and
+    ''' returns the box's text.
+    ''' </summary>
+    Function Answer(ByVal button As String, ByVal action As Action) As String
+        Dim said As String = Nothing
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(b) b.GetType().Name = "MessageBoxForm")
+                                   If box Is Nothing Then Exit Sub
+                                   timer.Stop()
+                                   said = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)
+                                   box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+                               End Sub
+        timer.Start()
+        action()
+        timer.Stop()
+        Return said
+    End Function
+End Module
