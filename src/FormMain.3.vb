@@ -198,7 +198,7 @@ Partial Public Class FormMain
                         If RadioButtonSeqReplace.Checked Then
                             ' For a name shorter than SeqNo, the kept length becomes 0, so the
                             ' whole name is replaced by the number.
-                            If EoName < SeqNo Then
+                            If EoName <= SeqNo Then
                                 EoName = SeqNo + 1
                             End If
                             ' Replaces the last SeqNo characters before the extension.
