@@ -52,14 +52,36 @@ Module Ui
         Return d
     End Function
 
-    ''' <summary>A control of FormMain that it keeps private, found by its name.</summary>
+    ''' <summary>A control that FormMain keeps private, found by its name.</summary>
     Function Find(ByVal f As FormMain, ByVal name As String) As Object
         Return f.Controls.Find(name, True)(0)
     End Function
 
-    ''' <summary>Calls one of FormMain's private handlers.</summary>
-    Sub Handler(ByVal f As FormMain, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
-        GetType(FormMain).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, New Object() {f, If(e, EventArgs.Empty)})
+    ''' <summary>Calls one of a form's private event handlers, as its event would.</summary>
+    Sub Handler(ByVal form As Object, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
+        form.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(form, New Object() {form, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Enter typed in a text box.</summary>
+    Function Enter() As KeyEventArgs
+        Return New KeyEventArgs(Keys.Enter)
+    End Function
+
+    ''' <summary>The file names that the grid lists, sorted.</summary>
+    Function Listed(ByVal f As FormMain) As String()
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(2).Value)).OrderBy(Function(n) n).ToArray()
+    End Function
+
+    ''' <summary>The grid row of this file.</summary>
+    Function RowOf(ByVal f As FormMain, ByVal name As String) As DataGridViewRow
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(2).Value) = name)
+    End Function
+
+    ''' <summary>Checks these files in the Select column.</summary>
+    Sub Check(ByVal f As FormMain, ByVal ParamArray names() As String)
+        For Each n In names
+            RowOf(f, n).Cells(1).Value = True
+        Next
     End Sub
 
     ''' <summary>
