@@ -1,0 +1,106 @@
+Imports AstroPhotoRename.My
+Imports Settings = AstroPhotoRename.My.MySettings
+
+''' <summary>The image window, the message window, Explore, Copy filename and Help.</summary>
+Public Class ViewerTests
+
+    <Fact>
+    Sub ImageWindowShowsTheImageItsModesAndStepsThroughTheGrid()
+        Run(Sub()
+                Dim d = Folder()
+                For Each n In {"a.png", "b.png", "c.png"}
+                    Using b As New Bitmap(40, 30)
+                        b.Save(Path.Combine(d, n), Imaging.ImageFormat.Png)
+                    End Using
+                Next
+                Settings.Default.InputFolder = d
+                Dim f = ShowMain()
+                Dim g = f.DataGridView1
+                g.CurrentCell = g.Rows(0).Cells(2)
+                Handler(f, "DataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(2, 0))
+                Dim p = MyProject.Forms.FormImageP
+                Assert.True(p.Visible)
+                Assert.Equal("AstroP-RN  " & CStr(g.Rows(0).Cells(2).Value), p.Text)
+                Assert.Equal(New Size(40, 30), p.PictureBox2.Image.Size)
+                Assert.Equal("Picture mode set to zoom", p.LabelMode.Text)
+                Handler(p, "LabelAuto_Click")
+                Assert.True(p.Panel1.Visible)
+                Assert.False(p.PictureBox2.Visible)
+                For Each m In {("LabelCenter_Click", PictureBoxSizeMode.CenterImage, "center"), ("LabelNormal_Click", PictureBoxSizeMode.Normal, "normal"),
+                               ("LabelStretch_Click", PictureBoxSizeMode.StretchImage, "stretch"), ("LabelZoom_Click", PictureBoxSizeMode.Zoom, "zoom")}
+                    Handler(p, m.Item1)
+                    Assert.Equal(m.Item2, p.PictureBox2.SizeMode)
+                    Assert.Equal("Picture mode set to " & m.Item3, p.LabelMode.Text)
+                    Assert.True(p.PictureBox2.Visible)
+                Next
+                Handler(p, "LabelOntop_Click")
+                Assert.True(p.TopMost)
+                Assert.True(p.LabelOnTopActive.Visible)
+                Handler(p, "PictureBox2_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, p.Width - 5, 10, 0))
+                Assert.Equal(1, g.CurrentRow.Index)
+                Assert.Equal("AstroP-RN  " & CStr(g.Rows(1).Cells(2).Value), p.Text)
+                Handler(p, "PictureBox2_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 10, 0))
+                Handler(p, "PictureBox2_MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 10, 0))
+                Assert.Equal(0, g.CurrentRow.Index)
+                p.Close()
+                Assert.True(f.ImageTop)
+                Assert.Equal(CInt(PictureBoxSizeMode.Zoom), f.PicStyle)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ClickingTheStatusLineShowsItsTextInTheMessageWindow()
+        Run(Sub()
+                Settings.Default.InputFolder = Folder("a.fit")
+                Dim f = ShowMain()
+                f.SelectDeselectMarkedToolStripMenuItem.PerformClick()
+                Handler(f, "LabelStatus_Click")
+                Assert.True(MyProject.Forms.Form_MSG_TEXT.Visible)
+                Assert.Equal("0 files selected", MyProject.Forms.Form_MSG_TEXT.TextBoxMsg.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ExploreStartsExplorerWithTheInputOrOutputFolder()
+        Dim bin = Folder(), log = Path.Combine(bin, "log"), path0 = Environment.GetEnvironmentVariable("PATH")
+        File.WriteAllText(Path.Combine(bin, "Explorer"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$*"" >> " & log & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(bin, "Explorer")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
+        Try
+            Run(Sub()
+                    Dim d1 = Folder(), d2 = Folder()
+                    Settings.Default.InputFolder = d1
+                    Settings.Default.OutputFolder = d2
+                    Dim f = ShowMain()
+                    f.ExploreInputToolStripMenuItem.PerformClick()
+                    f.ExploreOutputToolStripMenuItem.PerformClick()
+                    Dim waited = Stopwatch.StartNew()
+                    While (Not File.Exists(log) OrElse File.ReadAllLines(log).Length < 2) AndAlso waited.ElapsedMilliseconds < 10000
+                        Threading.Thread.Sleep(50)
+                    End While
+                    Assert.Equal(New String() {"/e, " & d1, "/e, " & d2}, File.ReadAllLines(log).OrderBy(Function(l) If(l.EndsWith(d1), 0, 1)))
+                End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path0)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub CopyFilenamePutsTheNameWithoutExtensionOnTheClipboard()
+        Run(Sub()
+                Settings.Default.InputFolder = Folder("M31_001.fit", "M42.fit")
+                Dim f = ShowMain()
+                f.DataGridView1.CurrentCell = RowOf(f, "M31_001.fit").Cells(2)
+                f.CopyFilenameToolStripMenuItem.PerformClick()
+                Assert.Equal("M31_001", Clipboard.GetText())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub HelpNamesTheHelpDocumentBesideTheProgram()
+        Run(Sub()
+                Dim f = ShowMain()
+                Assert.True(File.Exists(f.HelpProvider1.HelpNamespace), f.HelpProvider1.HelpNamespace)
+            End Sub)
+    End Sub
+End Class
