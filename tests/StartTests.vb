@@ -9,35 +9,26 @@ Public Class StartTests
                 Settings.Default.InputFolder = d
                 Dim f = ShowMain()
                 Assert.Equal(d, f.TextBoxFiles.Text)
-                Assert.Equal(New String() {"a.fit", "b.fit", "c.jpg"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(2).Value)).OrderBy(Function(n) n))
+                Assert.Equal(New String() {"a.fit", "b.fit", "c.jpg"}, Listed(f))
                 Assert.Equal("3", f.LabelFiles.Text)
             End Sub)
     End Sub
 
     <Fact>
     Sub ExitSaveYesSavesTheSettingsAndNoDoesNot()
-        Run(Sub()
-                Dim d = Folder("a.fit")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
-                f.TextBoxName.Text = "M31"
-                Find(f, "NumericUpDownSeq").Value = 3
-                Assert.Equal("Save settings?", Answer("No", Sub() f.ExitToolStripMenuItem.PerformClick()))
-                Settings.Default.Reload()
-                Assert.Equal("", Settings.Default.Name)
-                Assert.Equal(5, Settings.Default.SeqLength)
-            End Sub)
-        Run(Sub()
-                Dim d = Folder("a.fit")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
-                f.TextBoxName.Text = "M31"
-                Find(f, "NumericUpDownSeq").Value = 3
-                Answer("Yes", Sub() f.ExitToolStripMenuItem.PerformClick())
-                Settings.Default.Reload()
-                Assert.Equal("""M31""", Settings.Default.Name)
-                Assert.Equal(3, Settings.Default.SeqLength)
-                Assert.Equal(d, Settings.Default.InputFolder)
-            End Sub)
+        Dim d = Folder("a.fit")
+        For Each reply In {"No", "Yes"}
+            Run(Sub()
+                    Settings.Default.InputFolder = d
+                    Dim f = ShowMain()
+                    f.TextBoxName.Text = "M31"
+                    Find(f, "NumericUpDownSeq").Value = 3
+                    Assert.Equal("Save settings?", Answer(reply, Sub() f.ExitToolStripMenuItem.PerformClick()))
+                    Settings.Default.Reload()
+                    Assert.Equal(If(reply = "Yes", """M31""", ""), Settings.Default.Name)
+                    Assert.Equal(If(reply = "Yes", 3, 5), Settings.Default.SeqLength)
+                    Assert.Equal(d, Settings.Default.InputFolder)
+                End Sub)
+        Next
     End Sub
 End Class
