@@ -1,4 +1,3 @@
-Imports Settings = AstroPhotoRename.My.MySettings
 
 ''' <summary>ISO and exposure read through exiftool, and the exposure total.</summary>
 Public Class ExifTests
@@ -20,8 +19,7 @@ Public Class ExifTests
                 Photo(d, "a.jpg", "800", "30")
                 Photo(d, "c.jpg", "1600", "1/125")
                 Photo(d, "none.jpg")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
+                Dim f = ShowMain(d)
                 f.DataGridView1.CurrentCell = RowOf(f, "a.jpg").Cells(2)
                 Assert.Equal("ISO=800  Exposure=30", f.LabelStatus.Text)
                 Handler(f, "LabelExposure_Click")
@@ -48,8 +46,7 @@ Public Class ExifTests
                 Photo(d, "b.jpg", "800", "30")
                 Photo(d, "c.jpg", "1600", "1/125")
                 Photo(d, "d.jpg", "800", "30")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
+                Dim f = ShowMain(d)
                 Check(f, "a.jpg", "b.jpg", "c.jpg")
                 f.ButtonCalcExp.PerformClick()
                 Assert.Equal("Total expousre = 60 seconds, h:m:s (0:01:00) for 2 files", f.LabelStatus.Text)

@@ -1,4 +1,3 @@
-Imports Settings = AstroPhotoRename.My.MySettings
 
 ''' <summary>Move/Rename, Copy and Delete on the checked files.</summary>
 Public Class FileOperationTests
@@ -11,9 +10,7 @@ Public Class FileOperationTests
     Sub MoveRenameMovesCheckedFilesUnderTheirNewNamesAndPreviewsMissingNamesFirst()
         Run(Sub()
                 Dim d = Folder("a.fit", "b.fit", "c.fit"), out = Folder()
-                Settings.Default.InputFolder = d
-                Settings.Default.OutputFolder = out
-                Dim f = ShowMain()
+                Dim f = ShowMain(d, out)
                 f.TextBoxName.Text = "M31"
                 Check(f, "a.fit", "b.fit")
                 f.ButtonPreview.PerformClick()
@@ -34,9 +31,7 @@ Public Class FileOperationTests
     Sub CopyCopiesCheckedFilesUnderTheirNewNamesAndKeepsThem()
         Run(Sub()
                 Dim d = Folder("a.fit", "b.fit", "c.fit"), out = Folder()
-                Settings.Default.InputFolder = d
-                Settings.Default.OutputFolder = out
-                Dim f = ShowMain()
+                Dim f = ShowMain(d, out)
                 f.TextBoxName.Text = "M31"
                 Check(f, "a.fit", "b.fit")
                 f.CopyToolStripMenuItem.PerformClick()
@@ -50,9 +45,7 @@ Public Class FileOperationTests
     Sub AMoveThatFailsPartWayStopsThereAndLeavesTheErrorInTheStatusLine()
         Run(Sub()
                 Dim d = Folder("a.fit", "b.fit", "c.fit"), out = Folder()
-                Settings.Default.InputFolder = d
-                Settings.Default.OutputFolder = out
-                Dim f = ShowMain()
+                Dim f = ShowMain(d, out)
                 Check(f, "a.fit", "b.fit", "c.fit")
                 f.ButtonPreview.PerformClick()
                 File.Delete(Path.Combine(d, "b.fit"))
@@ -71,8 +64,7 @@ Public Class FileOperationTests
     Sub DeleteAsksAndDeletesTheCheckedFiles()
         Run(Sub()
                 Dim d = Folder("f1.fit", "f2.fit", "f3.fit", "f4.fit", "f5.fit")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
+                Dim f = ShowMain(d)
                 Check(f, "f2.fit", "f4.fit")
                 Assert.Equal("Delete selected files?", Answer("OK", Sub() f.DeleteToolStripMenuItem.PerformClick()))
                 Assert.Equal(New String() {"f1.fit", "f3.fit", "f5.fit"}, FilesIn(d))
@@ -85,8 +77,7 @@ Public Class FileOperationTests
     Sub DeleteCanceledOrWithNoFileCheckedDeletesNothing()
         Run(Sub()
                 Dim d = Folder("f1.fit", "f2.fit")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
+                Dim f = ShowMain(d)
                 Check(f, "f1.fit")
                 Answer("Cancel", Sub() f.DeleteToolStripMenuItem.PerformClick())
                 Assert.Equal("Delete canceled", f.LabelStatus.Text)

@@ -56,9 +56,7 @@ Public Class FolderTests
                 Dim d = Folder("top.fit")
                 Directory.CreateDirectory(Path.Combine(d, "sub"))
                 File.WriteAllText(Path.Combine(d, "sub", "in.fit"), "")
-                Settings.Default.InputFolder = d & "\sub"
-                Settings.Default.OutputFolder = d & "\sub"
-                Dim f = ShowMain()
+                Dim f = ShowMain(d & "\sub", d & "\sub")
                 Assert.Equal(New String() {"in.fit"}, Listed(f))
                 f.ButtonInUp.PerformClick()
                 Assert.Equal(d, f.TextBoxFiles.Text)
@@ -82,9 +80,7 @@ Public Class FolderTests
     Sub FolderMenuSetsInputFromOutputOutputFromInputAndSwitchesThem()
         Run(Sub()
                 Dim d1 = Folder("a.fit"), d2 = Folder("b.fit")
-                Settings.Default.InputFolder = d1
-                Settings.Default.OutputFolder = d2
-                Dim f = ShowMain()
+                Dim f = ShowMain(d1, d2)
                 f.SwitchInputAndOutputToolStripMenuItem.PerformClick()
                 Assert.Equal(d2, f.TextBoxFiles.Text)
                 Assert.Equal(d1, f.TextBoxOutputFolder.Text)
@@ -137,9 +133,7 @@ Public Class FolderTests
     Sub FolderPairsAreAddedRemovedLoadedAndKeptInSettings()
         Dim d1 = Folder("a.fit"), d2 = Folder("b.fit")
         Run(Sub()
-                Settings.Default.InputFolder = d1
-                Settings.Default.OutputFolder = d2
-                Dim f = ShowMain()
+                Dim f = ShowMain(d1, d2)
                 f.SaveInputOutputFolderPairToolStripMenuItem.PerformClick()
                 f.ShowInputOutputPairsToolStripMenuItem.PerformClick()
                 Dim pairs = MyProject.Forms.FormFolders
@@ -171,8 +165,7 @@ Public Class FolderTests
     <Fact>
     Sub FilterBoxAndPresetListOnlyTheMatchingFiles()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("a.fit", "b.jpg", "c.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("a.fit", "b.jpg", "c.fit"))
                 f.TextBoxFileFilter.Text = "*.fit"
                 Handler(f, "TextBoxFileFilter_KeyUp", Enter())
                 Assert.Equal(New String() {"a.fit", "c.fit"}, Listed(f))

@@ -1,4 +1,3 @@
-Imports Settings = AstroPhotoRename.My.MySettings
 
 ''' <summary>Set New Filename in its four modes, Clear, and the Select column's toggles.</summary>
 Public Class NewFilenameTests
@@ -11,8 +10,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub FieldsBuildNewNamesForCheckedAndMarkedRowsAndClearEmptiesThem()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("IMG_0001.cr2", "IMG_0002.cr2", "IMG_0003.cr2")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("IMG_0001.cr2", "IMG_0002.cr2", "IMG_0003.cr2"))
                 f.TextBoxName.Text = "M31"
                 f.TextBoxSec.Text = "30"
                 f.TextBoxIso.Text = "800"
@@ -33,8 +31,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub TypeExposureAndIsoFollowTheirFormatRules()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("a.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("a.fit"))
                 f.TextBoxName.Text = "M31"
                 Find(f, "NumericUpDownSeq").Value = 0
                 Check(f, "a.fit")
@@ -55,8 +52,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub NamePrefixOnlyKeepsTheCharactersFromBeginToEnd()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("IMG_0042.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("IMG_0042.fit"))
                 f.CheckBoxNameOnly.Checked = True
                 f.TextBoxName.Text = "M31_"
                 f.NumUpDownBeg.Value = 5
@@ -72,8 +68,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub SeqOnlyReplacesOrAppendsTheSequenceNumber()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("M31_001.fit", "ab.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("M31_001.fit", "ab.fit"))
                 f.CheckBoxSeqOnly.Checked = True
                 Find(f, "NumericUpDownSeq").Value = 3
                 f.TextBoxNum.Text = "007"
@@ -95,8 +90,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub SearchReplaceChangesTheSubStringOnly()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("IMG_0042.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("IMG_0042.fit"))
                 f.RadioButtonSearchReplace.Checked = True
                 f.TextBoxReplaceThis.Text = "IMG"
                 f.TextBoxReplaceWith.Text = "M31"
@@ -112,8 +106,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub SelectAllAndSelectMarkedToggleTheSelectColumn()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("a.fit", "b.fit", "c.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("a.fit", "b.fit", "c.fit"))
                 Dim selected = Function() f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells(1).Value) = "True").Select(Function(r) CStr(r.Cells(2).Value)).OrderBy(Function(n) n).ToArray()
                 f.SelectDeselectAllToolStripMenuItem.PerformClick()
                 Assert.Equal(New String() {"a.fit", "b.fit", "c.fit"}, selected())

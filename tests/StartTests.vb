@@ -6,8 +6,7 @@ Public Class StartTests
     Sub StartListsTheInputFolderAndItsCount()
         Run(Sub()
                 Dim d = Folder("a.fit", "b.fit", "c.jpg")
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
+                Dim f = ShowMain(d)
                 Assert.Equal(d, f.TextBoxFiles.Text)
                 Assert.Equal(New String() {"a.fit", "b.fit", "c.jpg"}, Listed(f))
                 Assert.Equal("3", f.LabelFiles.Text)
@@ -19,8 +18,7 @@ Public Class StartTests
         Dim d = Folder("a.fit")
         For Each reply In {"No", "Yes"}
             Run(Sub()
-                    Settings.Default.InputFolder = d
-                    Dim f = ShowMain()
+                    Dim f = ShowMain(d)
                     f.TextBoxName.Text = "M31"
                     Find(f, "NumericUpDownSeq").Value = 3
                     Assert.Equal("Save settings?", Answer(reply, Sub() f.ExitToolStripMenuItem.PerformClick()))

@@ -32,9 +32,12 @@ Module Ui
 
     ''' <summary>
     ''' FormMain as the program makes it, shown so that FormMain_Load runs on the settings that the
-    ''' test has set, saved first as an earlier run would have left them.
+    ''' test has set, with the input and output folders when given, saved first as an earlier run
+    ''' would have left them.
     ''' </summary>
-    Function ShowMain() As FormMain
+    Function ShowMain(Optional ByVal input As String = Nothing, Optional ByVal output As String = Nothing) As FormMain
+        If input IsNot Nothing Then Settings.Default.InputFolder = input
+        If output IsNot Nothing Then Settings.Default.OutputFolder = output
         Settings.Default.Save()
         Dim f As FormMain = AstroPhotoRename.My.MyProject.Forms.FormMain
         f.Show()

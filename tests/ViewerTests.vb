@@ -1,5 +1,4 @@
 Imports AstroPhotoRename.My
-Imports Settings = AstroPhotoRename.My.MySettings
 
 ''' <summary>The image window, the message window, Explore, Copy filename and Help.</summary>
 Public Class ViewerTests
@@ -13,8 +12,7 @@ Public Class ViewerTests
                         b.Save(Path.Combine(d, n), Imaging.ImageFormat.Png)
                     End Using
                 Next
-                Settings.Default.InputFolder = d
-                Dim f = ShowMain()
+                Dim f = ShowMain(d)
                 Dim g = f.DataGridView1
                 g.CurrentCell = g.Rows(0).Cells(2)
                 Handler(f, "DataGridView1_CellDoubleClick", New DataGridViewCellEventArgs(2, 0))
@@ -51,8 +49,7 @@ Public Class ViewerTests
     <Fact>
     Sub ClickingTheStatusLineShowsItsTextInTheMessageWindow()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("a.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("a.fit"))
                 f.SelectDeselectMarkedToolStripMenuItem.PerformClick()
                 Handler(f, "LabelStatus_Click")
                 Assert.True(MyProject.Forms.Form_MSG_TEXT.Visible)
@@ -69,9 +66,7 @@ Public Class ViewerTests
         Try
             Run(Sub()
                     Dim d1 = Folder(), d2 = Folder()
-                    Settings.Default.InputFolder = d1
-                    Settings.Default.OutputFolder = d2
-                    Dim f = ShowMain()
+                    Dim f = ShowMain(d1, d2)
                     f.ExploreInputToolStripMenuItem.PerformClick()
                     f.ExploreOutputToolStripMenuItem.PerformClick()
                     Dim waited = Stopwatch.StartNew()
@@ -88,8 +83,7 @@ Public Class ViewerTests
     <Fact>
     Sub CopyFilenamePutsTheNameWithoutExtensionOnTheClipboard()
         Run(Sub()
-                Settings.Default.InputFolder = Folder("M31_001.fit", "M42.fit")
-                Dim f = ShowMain()
+                Dim f = ShowMain(Folder("M31_001.fit", "M42.fit"))
                 f.DataGridView1.CurrentCell = RowOf(f, "M31_001.fit").Cells(2)
                 f.CopyFilenameToolStripMenuItem.PerformClick()
                 Assert.Equal("M31_001", Clipboard.GetText())
