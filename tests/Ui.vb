@@ -93,17 +93,53 @@ Module Ui
     ''' </summary>
     Function Answer(ByVal button As String, ByVal action As Action) As String
         Dim said As String = Nothing
+        WhenShown("MessageBoxForm", Sub(box)
+                                        said = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)
+                                        box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+                                    End Sub, action)
+        Return said
+    End Function
+
+    ''' <summary>Runs the action and picks this file in the open file dialog that it shows.</summary>
+    Sub Pick(ByVal file As String, ByVal action As Action)
+        WhenShown("DialogForm", Sub(box)
+                                    box.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                    box.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                End Sub, action)
+    End Sub
+
+    ''' <summary>Runs the action and hands the modal window of this type that it shows to answer.</summary>
+    Private Sub WhenShown(ByVal typeName As String, ByVal answer As Action(Of Form), ByVal action As Action)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(b) b.GetType().Name = "MessageBoxForm")
+                                   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(b) b.GetType().Name = typeName)
                                    If box Is Nothing Then Exit Sub
                                    timer.Stop()
-                                   said = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)
-                                   box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
+                                   answer(box)
                                End Sub
         timer.Start()
         action()
         timer.Stop()
-        Return said
+    End Sub
+
+    ''' <summary>
+    ''' A new executable script of this name that adds a line of its arguments to the file "log"
+    ''' beside it; returns the script's path.
+    ''' </summary>
+    Function Recorder(ByVal name As String) As String
+        Dim script = Path.Combine(Folder(), name)
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf '%s\n' ""$*"" >> " & Path.Combine(Path.GetDirectoryName(script), "log") & vbLf)
+        Process.Start("chmod", "+x " & script).WaitForExit()
+        Return script
+    End Function
+
+    ''' <summary>The lines that the recorder logged, once there are this many or ten seconds have passed.</summary>
+    Function Recorded(ByVal script As String, ByVal count As Integer) As String()
+        Dim log = Path.Combine(Path.GetDirectoryName(script), "log")
+        Dim waited = Stopwatch.StartNew()
+        While (Not File.Exists(log) OrElse File.ReadAllLines(log).Length < count) AndAlso waited.ElapsedMilliseconds < 10000
+            Threading.Thread.Sleep(50)
+        End While
+        Return If(File.Exists(log), File.ReadAllLines(log), New String() {})
     End Function
 End Module

@@ -1,6 +1,7 @@
 Imports AstroPhotoRename.My
+Imports Settings = AstroPhotoRename.My.MySettings
 
-''' <summary>The image window, the message window, Explore, Copy filename and Help.</summary>
+''' <summary>The image window, the message window, Explore, the viewers, Copy filename and Help.</summary>
 Public Class ViewerTests
 
     <Fact>
@@ -59,25 +60,40 @@ Public Class ViewerTests
 
     <Fact>
     Sub ExploreStartsExplorerWithTheInputOrOutputFolder()
-        Dim bin = Folder(), log = Path.Combine(bin, "log"), path0 = Environment.GetEnvironmentVariable("PATH")
-        File.WriteAllText(Path.Combine(bin, "Explorer"), "#!/bin/sh" & vbLf & "printf '%s\n' ""$*"" >> " & log & vbLf)
-        Process.Start("chmod", "+x " & Path.Combine(bin, "Explorer")).WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
+        Dim explorer = Recorder("Explorer"), path0 = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(explorer) & ":" & path0)
         Try
             Run(Sub()
                     Dim d1 = Folder(), d2 = Folder()
                     Dim f = ShowMain(d1, d2)
                     f.ExploreInputToolStripMenuItem.PerformClick()
                     f.ExploreOutputToolStripMenuItem.PerformClick()
-                    Dim waited = Stopwatch.StartNew()
-                    While (Not File.Exists(log) OrElse File.ReadAllLines(log).Length < 2) AndAlso waited.ElapsedMilliseconds < 10000
-                        Threading.Thread.Sleep(50)
-                    End While
-                    Assert.Equal(New String() {"/e, " & d1, "/e, " & d2}, File.ReadAllLines(log).OrderBy(Function(l) If(l.EndsWith(d1), 0, 1)))
+                    Assert.Equal(New String() {"/e, " & d1, "/e, " & d2}, Recorded(explorer, 2).OrderBy(Function(l) If(l.EndsWith(d1), 0, 1)))
                 End Sub)
         Finally
             Environment.SetEnvironmentVariable("PATH", path0)
         End Try
+    End Sub
+
+    <Fact>
+    Sub ViewFileUsingTheLastOrAPickedProgramStartsItWithTheRowsPath()
+        Dim viewer = Recorder("viewer"), picked = Recorder("other.sh")
+        Run(Sub()
+                Dim d = Folder("a.fit", "b.fit")
+                Settings.Default.LastExtProgram = viewer
+                Dim f = ShowMain(d)
+                Assert.True(f.ViewFileUsingToolStripMenuItem.Enabled)
+                Assert.Equal("View file using viewer", f.ViewFileUsingToolStripMenuItem.Text)
+                f.DataGridView1.CurrentCell = RowOf(f, "a.fit").Cells(2)
+                f.ViewFileUsingToolStripMenuItem.PerformClick()
+                Assert.Equal(New String() {d & "\a.fit"}, Recorded(viewer, 1))
+                f.DataGridView1.CurrentCell = RowOf(f, "b.fit").Cells(2)
+                Pick(picked, Sub() f.ViewFileUsingExternalProgramToolStripMenuItem.PerformClick())
+                Assert.Equal(New String() {d & "\b.fit"}, Recorded(picked, 1))
+                Assert.Equal("View file using other", f.ViewFileUsingToolStripMenuItem.Text)
+                Assert.Equal(picked, f.GetType().GetField("LastExtProgram", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
+                Assert.Equal(d & "\b.fit", Clipboard.GetText())
+            End Sub)
     End Sub
 
     <Fact>
