@@ -29,4 +29,15 @@ Public Class StartTests
                 End Sub)
         Next
     End Sub
+
+    <Fact>
+    Sub ClosingTheWindowSavesTheSettingsWithoutAsking()
+        Run(Sub()
+                Dim f = ShowMain(Folder("a.fit"))
+                f.TextBoxName.Text = "M42"
+                Assert.Null(Answer("Yes", Sub() f.Close()))
+                Settings.Default.Reload()
+                Assert.Equal("""M42""", Settings.Default.Name)
+            End Sub)
+    End Sub
 End Class
