@@ -9,6 +9,7 @@ Public Class FormHist
         'select an item from the input folder history list
         Dim SelFolder As String = ListBoxHist.SelectedItem
         Dim SelPos As Integer = ListBoxHist.SelectedIndex
+        If SelPos < 0 Then Exit Sub ' nothing selected
         Dim MaxI As Integer = FormMain.FolderInMaxI
         FormMain.InputFolder = SelFolder
         FormMain.FolderInPos = SelPos
@@ -20,10 +21,10 @@ Public Class FormHist
         'adjust the back/fwd buttons
         If SelPos = 0 Then
             FormMain.ButtonInBack.Enabled = False
-            If MaxI > SelPos Then FormMain.ButtonInFwd.Enabled = True
         Else
             FormMain.ButtonInBack.Enabled = True
         End If
+        If MaxI > SelPos Then FormMain.ButtonInFwd.Enabled = True
         ' The last entry, index MaxI, has nothing after it.
         If SelPos = MaxI Then
             FormMain.ButtonInFwd.Enabled = False

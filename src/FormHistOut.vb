@@ -9,6 +9,7 @@ Public Class FormHistOut
         'select an item from the output folder history list
         Dim SelFolder As String = ListBoxHist.SelectedItem
         Dim SelPos As Integer = ListBoxHist.SelectedIndex
+        If SelPos < 0 Then Exit Sub ' nothing selected
         Dim MaxI As Integer = FormMain.FolderOutMaxI
         FormMain.OutputFolder = SelFolder
         FormMain.FolderOutPos = SelPos
@@ -16,10 +17,10 @@ Public Class FormHistOut
         'adjust the back/fwd output folder buttons
         If SelPos = 0 Then
             FormMain.ButtonOutBack.Enabled = False
-            If MaxI > SelPos Then FormMain.ButtonOutFwd.Enabled = True
         Else
             FormMain.ButtonOutBack.Enabled = True
         End If
+        If MaxI > SelPos Then FormMain.ButtonOutFwd.Enabled = True
         ' The last entry, index MaxI, has nothing after it.
         If SelPos = MaxI Then
             FormMain.ButtonOutFwd.Enabled = False

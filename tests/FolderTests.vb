@@ -98,17 +98,23 @@ Public Class FolderTests
     <Fact>
     Sub HistoryWindowsGoToADoubleClickedFolderAndClearEmptiesThem()
         Run(Sub()
-                Dim d1 = Folder("a.fit"), d2 = Folder("b.fit")
+                Dim d1 = Folder("a.fit"), d2 = Folder("b.fit"), d3 = Folder("c.fit")
                 Dim f = ShowMain()
-                TypeInput(f, d1)
-                TypeInput(f, d2)
-                For Each d In {d1, d2}
+                For Each d In {d1, d2, d3}
+                    TypeInput(f, d)
                     f.TextBoxOutputFolder.Text = d
                     Handler(f, "TextBoxOutputFolder_KeyUp", Enter())
                 Next
                 f.InputFolderHistoryToolStripMenuItem.PerformClick()
                 Dim hist = MyProject.Forms.FormHist
-                Assert.Equal(New String() {d1, d2}, Items(hist.ListBoxHist))
+                Assert.Equal(New String() {d1, d2, d3}, Items(hist.ListBoxHist))
+                ' From the last entry to a middle one: both Back and Forward lead somewhere.
+                Assert.False(f.ButtonInFwd.Enabled)
+                hist.ListBoxHist.SelectedIndex = 1
+                Handler(hist, "ListBoxHist_DoubleClick")
+                Assert.Equal(New String() {"b.fit"}, Listed(f))
+                Assert.True(f.ButtonInBack.Enabled)
+                Assert.True(f.ButtonInFwd.Enabled)
                 hist.ListBoxHist.SelectedIndex = 0
                 Handler(hist, "ListBoxHist_DoubleClick")
                 Assert.Equal(New String() {"a.fit"}, Listed(f))
@@ -116,7 +122,12 @@ Public Class FolderTests
                 Assert.True(f.ButtonInFwd.Enabled)
                 f.OutputFolderHistoryToolStripMenuItem.PerformClick()
                 Dim histOut = MyProject.Forms.FormHistOut
-                Assert.Equal(New String() {d1, d2}, Items(histOut.ListBoxHist))
+                Assert.Equal(New String() {d1, d2, d3}, Items(histOut.ListBoxHist))
+                Assert.False(f.ButtonOutFwd.Enabled)
+                histOut.ListBoxHist.SelectedIndex = 1
+                Handler(histOut, "ListBoxHist_DoubleClick")
+                Assert.Equal(d2, f.TextBoxOutputFolder.Text)
+                Assert.True(f.ButtonOutFwd.Enabled)
                 histOut.ListBoxHist.SelectedIndex = 0
                 Handler(histOut, "ListBoxHist_DoubleClick")
                 Assert.Equal(d1, f.TextBoxOutputFolder.Text)
