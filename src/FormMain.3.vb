@@ -597,15 +597,15 @@ Partial Public Class FormMain
     Function UpOneDir(ByVal folder As String)
         Dim D As String = ""
 
-        ' Drops the last "\"-separated part: "C:\Astro\M31" gives "C:\Astro", and "C:\" gives
-        ' "C:". A path with no "\" comes back unchanged, so the callers skip the update.
+        ' Drops the last "\"-separated part: "C:\Astro\M31" gives "C:\Astro", and "C:\Astro" gives
+        ' "C:\". "C:\" and a path with no "\" come back unchanged, so the callers skip the update.
         Dim L() As String = Split(folder, "\")
         If UBound(L) > 0 Then
             For P As Integer = 0 To UBound(L) - 1
                 D = D + L(P) + "\"
             Next
 
-            D = Mid(D, 1, D.Length - 1)
+            If Not D.EndsWith(":\") Then D = Mid(D, 1, D.Length - 1)
 
         Else
             D = folder

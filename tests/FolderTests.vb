@@ -71,7 +71,8 @@ Public Class FolderTests
         Run(Sub()
                 Dim f = MyProject.Forms.FormMain
                 Assert.Equal("C:\Astro", f.UpOneDir("C:\Astro\M31"))
-                Assert.Equal("C:", f.UpOneDir("C:\"))
+                Assert.Equal("C:\", f.UpOneDir("C:\Astro"))
+                Assert.Equal("C:\", f.UpOneDir("C:\"))
                 Assert.Equal("Astro", f.UpOneDir("Astro"))
             End Sub)
     End Sub
