@@ -171,9 +171,7 @@ Partial Public Class FormMain
                     If CheckBoxNameOnly.Checked Then
                         Dim BegP As Integer = NumUpDownBeg.Value, endp As Integer = NumericUpDownEnd.Value
                         Ext = Path.GetExtension(Fil)
-                        ' String.Replace removes every occurrence of the extension text, not only
-                        ' the one at the end.
-                        Fil = Fil.Replace(Ext, "") ' remove ext
+                        Fil = Mid(Fil, 1, Fil.Length - Ext.Length) ' remove ext
                         If BegP > 0 Then
                             ' Keeps characters BegP through endp, 1-based and inclusive.
                             ' "IMG_0042" with 5 and 8 gives "0042". If endp is below BegP - 1, the
@@ -194,7 +192,8 @@ Partial Public Class FormMain
                         If CheckBoxNameOnly.Checked Then Fil = NewFil
                         SeqNo = NumericUpDownSeq.Value
                         Ext = Path.GetExtension(Fil)
-                        EoName = InStr(Fil, Ext)
+                        ' Position where the extension begins, or just past a name without one.
+                        EoName = Fil.Length - Ext.Length + 1
                         If RadioButtonSeqReplace.Checked Then
                             ' For a name shorter than SeqNo, the kept length becomes 0, so the
                             ' whole name is replaced by the number.

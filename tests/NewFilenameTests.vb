@@ -52,14 +52,15 @@ Public Class NewFilenameTests
     <Fact>
     Sub NamePrefixOnlyKeepsTheCharactersFromBeginToEnd()
         Run(Sub()
-                Dim f = ShowMain(Folder("IMG_0042.fit"))
+                Dim f = ShowMain(Folder("IMG_0042.fit", "IMG_0043"))
                 f.CheckBoxNameOnly.Checked = True
                 f.TextBoxName.Text = "M31_"
                 f.NumUpDownBeg.Value = 5
                 f.NumericUpDownEnd.Value = 8
-                Check(f, "IMG_0042.fit")
+                Check(f, "IMG_0042.fit", "IMG_0043")
                 f.ButtonPreview.PerformClick()
                 Assert.Equal("M31_0042.fit", NewName(f, "IMG_0042.fit"))
+                Assert.Equal("M31_0043", NewName(f, "IMG_0043"))
                 f.NumUpDownBeg.Value = 0
                 Assert.Equal("IMG_0042.fit", NewName(f, "IMG_0042.fit"))
             End Sub)
@@ -68,7 +69,7 @@ Public Class NewFilenameTests
     <Fact>
     Sub SeqOnlyReplacesOrAppendsTheSequenceNumber()
         Run(Sub()
-                Dim f = ShowMain(Folder("M31_001.fit", "ab.fit"))
+                Dim f = ShowMain(Folder("M31_001.fit", "ab.fit", "M31_002"))
                 f.CheckBoxSeqOnly.Checked = True
                 Find(f, "NumericUpDownSeq").Value = 3
                 f.TextBoxNum.Text = "007"
@@ -78,9 +79,13 @@ Public Class NewFilenameTests
                 f.RadioButtonSeqAppend.Checked = True
                 f.ButtonPreview.PerformClick()
                 Assert.Equal("M31_001_007.fit", NewName(f, "M31_001.fit"))
+                RowOf(f, "M31_001.fit").Cells(1).Value = False
+                Check(f, "M31_002")
+                f.ButtonPreview.PerformClick()
+                Assert.Equal("M31_002_007", NewName(f, "M31_002"))
                 ' A name shorter than Len. is replaced whole by the number.
                 f.RadioButtonSeqReplace.Checked = True
-                RowOf(f, "M31_001.fit").Cells(1).Value = False
+                RowOf(f, "M31_002").Cells(1).Value = False
                 Check(f, "ab.fit")
                 f.ButtonPreview.PerformClick()
                 Assert.Equal("007.fit", NewName(f, "ab.fit"))
