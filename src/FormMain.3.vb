@@ -29,8 +29,8 @@ Partial Public Class FormMain
         My.Settings.Sec = DoBlanks(TextBoxSec.Text)
         My.Settings.ISO = DoBlanks(TextBoxIso.Text)
         My.Settings.SepBegNo = DoBlanks(TextBoxSepBegNo.Text)
-        ' CInt throws on empty or non-numeric text.
-        My.Settings.Num = CInt(TextBoxNum.Text)
+        ' An empty box saves 0.
+        My.Settings.Num = Val(TextBoxNum.Text)
         My.Settings.FileFilter = TextBoxFileFilter.Text
         My.Settings.ReSeqOnly = CheckBoxSeqOnly.Checked
         My.Settings.SeqLength = NumericUpDownSeq.Value
@@ -153,7 +153,7 @@ Partial Public Class FormMain
         SepX = TextBoxSep.Text
         SepBeg = TextBoxSepBegNo.Text
         SepCur = SepX
-        Num = CInt(TextBoxNum.Text)
+        Num = Val(TextBoxNum.Text)
 
         ' Clicking the button while a file operation runs lands here through ButtonPreview_Click.
         ' Clearing DoingFileOp makes the loop in FileOperation stop, and no names are built.

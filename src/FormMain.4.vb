@@ -268,7 +268,7 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub NumericUpDownSeq_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownSeq.ValueChanged
 
-        Dim xx As Integer = TextBoxNum.Text
+        Dim xx As Integer = Val(TextBoxNum.Text)
         BegNoMask = ""
         For k As Integer = 1 To NumericUpDownSeq.Value
             BegNoMask = BegNoMask & "0"

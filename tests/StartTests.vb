@@ -35,9 +35,11 @@ Public Class StartTests
         Run(Sub()
                 Dim f = ShowMain(Folder("a.fit"))
                 f.TextBoxName.Text = "M42"
+                f.TextBoxNum.Text = ""
                 Assert.Null(Answer("Yes", Sub() f.Close()))
                 Settings.Default.Reload()
                 Assert.Equal("""M42""", Settings.Default.Name)
+                Assert.Equal(0, Settings.Default.Num)
             End Sub)
     End Sub
 End Class
