@@ -719,7 +719,7 @@ Partial Public Class FormMain
             If R2 > ProgressBar1.Maximum Then R2 = ProgressBar1.Maximum
             ProgressBar1.Value = R2
             LabelProgP.Text = Format(P, "###.0%")
-            If R > 0 Then CurName = DataGridView1.Rows(R).Cells(2).Value
+            CurName = DataGridView1.Rows(R).Cells(2).Value
             LabelStatus.Text = OpTypeCur & Selected & " of " & FileMax & "  " & CurName
             ProgressBar1.Refresh()
             LabelProgP.Refresh()

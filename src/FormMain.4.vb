@@ -394,17 +394,19 @@ Partial Public Class FormMain
 
         ' The file is read into memory and the Bitmap is built from a MemoryStream, so the image
         ' file is not kept open by the Bitmap.
-        buffer = File.ReadAllBytes(FullFileName)
-
-        Dim stream As MemoryStream = New MemoryStream(buffer)
-
         Try
+            buffer = File.ReadAllBytes(FullFileName)
+
+            Dim stream As MemoryStream = New MemoryStream(buffer)
+
             FormImageP.PictureBox1.Image = New Bitmap(stream)
+            stream.Position = 0
             FormImageP.PictureBox2.Image = New Bitmap(stream)
             FormImageP.Text = "AstroP-RN  " & Path.GetFileName(FullFileName)
             FormImageP.Show()
 
         Catch ex As Exception
+            LabelStatus.Text = ex.Message
         End Try
 
     End Sub
@@ -495,7 +497,7 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub CalcExposures()
 
-        Dim TotSeconds As Integer = 0
+        Dim TotSeconds As Double = 0
         FileMax = 0
 
         For r = 0 To Rows - 1
