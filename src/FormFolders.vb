@@ -26,13 +26,13 @@ Public Class FormFolders
 
         'save the folder pair list
         Dim MaxI As Integer = ListBoxFolders.Items.Count
-        Dim TempToolTip As String = ""
+        Dim FolderPairList As String = ""
         If MaxI > 0 Then
             For I As Integer = 0 To MaxI - 1
-                TempToolTip = TempToolTip & ListBoxFolders.Items.Item(I) & "~"
+                FolderPairList = FolderPairList & ListBoxFolders.Items.Item(I) & "~"
             Next I
         End If
-        FormMain.InOutFoldersSaved = TempToolTip
+        FormMain.InOutFoldersSaved = FolderPairList
     End Sub
 
     Private Sub ButtonClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClear.Click

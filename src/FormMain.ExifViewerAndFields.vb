@@ -97,7 +97,7 @@ Partial Public Class FormMain
 
         Try
             Dim ExifTool As New System.Diagnostics.Process
-            Dim ExifToolUI As New System.Diagnostics.ProcessStartInfo
+            Dim ExifToolInfo As New System.Diagnostics.ProcessStartInfo
 
             ' Only the first call shows this message. DoEvents lets the label and cursor repaint
             ' before the blocking start. Every call puts the cursor back afterwards.
@@ -108,49 +108,49 @@ Partial Public Class FormMain
                 ExifToolFirstRun = False
             End If
 
-            ExifToolUI.FileName = Application.StartupPath & "\exiftool.exe"
+            ExifToolInfo.FileName = Application.StartupPath & "\exiftool.exe"
             ' The leading space keeps the debug message readable, since it joins FileName and
             ' Arguments. The quotes keep a path with spaces as one argument.
-            ExifToolUI.Arguments = " -s -ISO -ShutterSpeed """ & ImageName & """"
+            ExifToolInfo.Arguments = " -s -ISO -ShutterSpeed """ & ImageName & """"
 
             If ShowExiftoolDebug.Checked Then
-                Dim ET As String = ExifToolUI.FileName & ExifToolUI.Arguments
+                Dim ET As String = ExifToolInfo.FileName & ExifToolInfo.Arguments
 
                 MsgBox(ET, MsgBoxStyle.OkOnly, "exiftool command")
 
             End If
 
             ' UseShellExecute must be False for RedirectStandardOutput to work.
-            ExifToolUI.UseShellExecute = False
-            ExifToolUI.RedirectStandardOutput = True
-            ExifToolUI.CreateNoWindow = True
-            ExifTool.StartInfo = ExifToolUI
+            ExifToolInfo.UseShellExecute = False
+            ExifToolInfo.RedirectStandardOutput = True
+            ExifToolInfo.CreateNoWindow = True
+            ExifTool.StartInfo = ExifToolInfo
             ExifTool.Start()
             Dim ExifToolOut As StreamReader = ExifTool.StandardOutput
-            Dim y(100) As String
+            Dim ExifLines(100) As String
             Dim ii As Integer = 0
             ImageISO = ""
             ImageSpeed = ""
-            Dim a As String, b As Integer
+            Dim ExifLine As String, ColonPos As Integer
             While Not ExifToolOut.EndOfStream
-                y(ii) = ExifToolOut.ReadLine
+                ExifLines(ii) = ExifToolOut.ReadLine
                 ii = ii + 1
             End While
 
-            ' Every slot of y is scanned. Slots that were never filled are Nothing and match
-            ' neither tag name.
-            For ii = 0 To UBound(y)
-                a = y(ii)
+            ' Every slot of ExifLines is scanned. Slots that were never filled are Nothing and
+            ' match neither tag name.
+            For ii = 0 To UBound(ExifLines)
+                ExifLine = ExifLines(ii)
                 ' Mid is 1-based and takes the text two characters past the colon. For "ISO :
-                ' 800", b is 5 and Mid(a, 7, 5) gives "800". ISO keeps at most 5 characters and
-                ' the speed at most 10.
-                If Mid(a, 1, 3) = "ISO" Then
-                    b = InStr(a, ":")
-                    ImageISO = Mid(a, b + 2, 5)
+                ' 800", ColonPos is 5 and Mid(ExifLine, 7, 5) gives "800". ISO keeps at most 5
+                ' characters and the speed at most 10.
+                If Mid(ExifLine, 1, 3) = "ISO" Then
+                    ColonPos = InStr(ExifLine, ":")
+                    ImageISO = Mid(ExifLine, ColonPos + 2, 5)
                 End If
-                If Mid(a, 1, 12) = "ShutterSpeed" Then
-                    b = InStr(a, ":")
-                    ImageSpeed = Mid(a, b + 2, 10)
+                If Mid(ExifLine, 1, 12) = "ShutterSpeed" Then
+                    ColonPos = InStr(ExifLine, ":")
+                    ImageSpeed = Mid(ExifLine, ColonPos + 2, 10)
                 End If
             Next
 
@@ -268,13 +268,13 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub NumericUpDownSeq_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDownSeq.ValueChanged
 
-        Dim xx As Integer = Val(TextBoxNum.Text)
+        Dim BegNo As Integer = Val(TextBoxNum.Text)
         BegNoMask = ""
         For k As Integer = 1 To NumericUpDownSeq.Value
             BegNoMask = BegNoMask & "0"
         Next
         TextBoxNum.Mask = BegNoMask
-        TextBoxNum.Text = Format(xx, BegNoMask)
+        TextBoxNum.Text = Format(BegNo, BegNoMask)
         If NumericUpDownSeq.Value = 0 Then
             LabelSeq0.Visible = True
         Else
@@ -559,9 +559,9 @@ Partial Public Class FormMain
     Private Sub TimerProgressExp_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerProgressExp.Tick
 
         ' Fraction of files done, for example 3 of 12 gives 0.25, shown as "25%".
-        Dim xp As Single = Selected / FileMax
+        Dim Fraction As Single = Selected / FileMax
         ProgressBar1.Value = Selected
-        LabelProgP.Text = Format(xp, "###%")
+        LabelProgP.Text = Format(Fraction, "###%")
 
     End Sub
 

@@ -103,7 +103,7 @@ Partial Public Class FormMain
 
     Sub ReadFolder()
         Dim Files() As IO.FileInfo, DirInf As IO.DirectoryInfo
-        Dim file As IO.FileInfo, d As DateTime, Pre() As String
+        Dim file As IO.FileInfo, d As DateTime, RowCells() As String
 
         Try
             DirInf = New IO.DirectoryInfo(InputFolder)
@@ -117,8 +117,8 @@ Partial Public Class FormMain
                 d = IO.File.GetLastWriteTime(file.FullName)
                 ' The "/" and ":" in the format are replaced by the current culture's date and
                 ' time separators. Sizes are in KB, rounded half to even: 2560 bytes gives 2.
-                Pre = New String() {CStr(Rows + 1), CStr(False), file.Name, Format(Math.Round(file.Length / 1024), "###,###,###,##0"), d.ToString("MM/dd/yyyy HH:mm:ss"), ""}
-                DataGridView1.Rows.Add(Pre)
+                RowCells = New String() {CStr(Rows + 1), CStr(False), file.Name, Format(Math.Round(file.Length / 1024), "###,###,###,##0"), d.ToString("MM/dd/yyyy HH:mm:ss"), ""}
+                DataGridView1.Rows.Add(RowCells)
                 Rows += 1
             Next
 
@@ -145,10 +145,10 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub PreviewNewFilename()
-        Dim base As String, Num As Integer, Ext As String
+        Dim FilExt As String, Num As Integer, Ext As String
         Dim Fil$, NewFil$, SepBeg$
         Dim SepX$, SepCur$
-        Dim Secs As Integer, BegISO As Integer, IsoFmt$
+        Dim Secs As Integer, BegISO As Integer, NumFmt$
 
         SepX = TextBoxSep.Text
         SepBeg = TextBoxSepBegNo.Text
@@ -215,7 +215,7 @@ Partial Public Class FormMain
                     If Not CheckBoxNameOnly.Checked And Not CheckBoxSeqOnly.Checked Then
                         Dim SepX2$
                         ' The extension including its dot, added back at the end.
-                        base = Microsoft.VisualBasic.Right(Fil, Path.GetExtension(Fil).Length)
+                        FilExt = Microsoft.VisualBasic.Right(Fil, Path.GetExtension(Fil).Length)
                         NewFil = TextBoxName.Text & TextBoxType.Text
                         ' An empty type drops only the separator before the exposure part.
                         If TextBoxType.Text = "" Then SepCur = ""
@@ -225,8 +225,8 @@ Partial Public Class FormMain
                                 Secs = CInt(TextBoxSec.Text)
                                 ' 30 gives "30Sec". Text starting with "0", such as "030", forces
                                 ' four digits: "0030Sec".
-                                IsoFmt = "###0Sec" : If Mid(TextBoxSec.Text, 1, 1) = "0" Then IsoFmt = "0000Sec"
-                                NewFil = NewFil + SepCur + Format(Secs, IsoFmt)
+                                NumFmt = "###0Sec" : If Mid(TextBoxSec.Text, 1, 1) = "0" Then NumFmt = "0000Sec"
+                                NewFil = NewFil + SepCur + Format(Secs, NumFmt)
                             Else
                                 ' Text whose second character is "-", such as "1-250", gets
                                 ' "thSec" appended. Any other non-numeric text is appended
@@ -243,8 +243,8 @@ Partial Public Class FormMain
                             BegISO = CInt(TextBoxIso.Text)
                             ' 800 gives "ISO800"; "0800" gives "ISO00800". The ISO separator is
                             ' used even when Type is empty.
-                            IsoFmt = "ISO####0" : If Mid(TextBoxIso.Text, 1, 1) = "0" Then IsoFmt = "ISO00000"
-                            NewFil = NewFil + SepX + Format(BegISO, IsoFmt)
+                            NumFmt = "ISO####0" : If Mid(TextBoxIso.Text, 1, 1) = "0" Then NumFmt = "ISO00000"
+                            NewFil = NewFil + SepX + Format(BegISO, NumFmt)
                         Else
                             SepX2 = SepX
                             If TextBoxIso.Text = "" Then SepX2 = ""
@@ -252,10 +252,10 @@ Partial Public Class FormMain
                         End If
 
                         If NumericUpDownSeq.Value > 0 Then
-                            NewFil = NewFil & SepBeg & Format(Num, BegNoMask) & base
+                            NewFil = NewFil & SepBeg & Format(Num, BegNoMask) & FilExt
                             NextSeq = Num + 1
                         Else
-                            NewFil = NewFil + base
+                            NewFil = NewFil + FilExt
                         End If
 
                         ' Num advances for every checked row, even when no sequence number is
@@ -296,20 +296,20 @@ Partial Public Class FormMain
             OutputFolderHistRefresh()
         End If
 
-        Dim f, f2 As Long, doupdate As Boolean, ans$
+        Dim PumpSec, NowSec As Long, NamesSet As Boolean, ans$
 
         If Rows > 0 Then
             If FileOp <> 3 Then
-                doupdate = True
+                NamesSet = True
                 TextBoxName.Focus()
 
                 For R = 0 To Rows - 1
                     ' Rename and copy need a new name for every checked row. One missing name
                     ' reruns the preview for all checked rows.
-                    If DataGridView1.Rows(R).Cells(5).Value = "" And DataGridView1.Rows(R).Cells(1).Value = True Then doupdate = False
+                    If DataGridView1.Rows(R).Cells(5).Value = "" And DataGridView1.Rows(R).Cells(1).Value = True Then NamesSet = False
                 Next
 
-                If Not doupdate Then ButtonPreview.PerformClick()
+                If Not NamesSet Then ButtonPreview.PerformClick()
             Else
                 ans = MsgBox("Delete selected files?", MsgBoxStyle.OkCancel, "AstroPhotoRename")
                 If ans = vbCancel Then LabelStatus.Text = "Delete canceled" : Exit Sub
@@ -352,7 +352,7 @@ Partial Public Class FormMain
 
             ' Start of the throttle window for Application.DoEvents. The window is counted in
             ' whole seconds.
-            f = Int(DateTime.Now.Ticks / (10 ^ 7))
+            PumpSec = Int(DateTime.Now.Ticks / (10 ^ 7))
 
             Application.DoEvents()
 
@@ -388,10 +388,10 @@ Partial Public Class FormMain
                     End Try
                 End If
 
-                f2 = Int(DateTime.Now.Ticks / (10 ^ 7))
-                ' Ticks are 100 ns, so f and f2 are whole seconds. "> 1" pumps the UI only after
-                ' about two seconds, so a Stop click takes effect at the next two-second mark.
-                If f2 - f > 1 Then Application.DoEvents() : f = Int(DateTime.Now.Ticks / (10 ^ 7))
+                NowSec = Int(DateTime.Now.Ticks / (10 ^ 7))
+                ' Ticks are 100 ns, so PumpSec and NowSec are whole seconds. "> 1" pumps the UI only
+                ' after about two seconds, so a Stop click takes effect at the next two-second mark.
+                If NowSec - PumpSec > 1 Then Application.DoEvents() : PumpSec = Int(DateTime.Now.Ticks / (10 ^ 7))
 
                 If Not DoingFileOp Then Exit For
             Next R
@@ -714,10 +714,10 @@ Partial Public Class FormMain
             ' 3 of 8 gives P 0.375. The label shows "37.5%", and the bar gets 38 because assigning
             ' to Integer rounds half to even.
             Dim P As Single = Selected / FileMax
-            Dim R2 As Integer = P * 100
+            Dim Percent As Integer = P * 100
             Dim CurName$ = ""
-            If R2 > ProgressBar1.Maximum Then R2 = ProgressBar1.Maximum
-            ProgressBar1.Value = R2
+            If Percent > ProgressBar1.Maximum Then Percent = ProgressBar1.Maximum
+            ProgressBar1.Value = Percent
             LabelProgP.Text = Format(P, "###.0%")
             CurName = DataGridView1.Rows(R).Cells(2).Value
             LabelStatus.Text = OpTypeCur & Selected & " of " & FileMax & "  " & CurName
