@@ -374,7 +374,6 @@ Partial Public Class FormMain
 
     Private Sub ViewImageButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewImageButton.Click
 
-        Dim col As Integer = DataGridView1.CurrentCell.ColumnIndex
         Dim FullFileName As String = InputFolder & "\" & DataGridView1.CurrentRow.Cells(2).Value()
         Try
             System.Diagnostics.Process.Start(FullFileName)
@@ -388,7 +387,6 @@ Partial Public Class FormMain
 
     Private Sub ViewImageWindowButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewImageWindowButton.Click
 
-        Dim Col As Integer = DataGridView1.CurrentCell.ColumnIndex
         Dim buffer As Byte()
         Dim FullFileName As String = InputFolder & "\" & DataGridView1.CurrentRow.Cells(2).Value()
 
@@ -413,7 +411,6 @@ Partial Public Class FormMain
 
     Private Sub ViewFileUsingExternalProgramToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewFileUsingExternalProgramToolStripMenuItem.Click
 
-        Dim Col As Integer = DataGridView1.CurrentCell.ColumnIndex
         Dim FullFileName As String = InputFolder & "\" & DataGridView1.CurrentRow.Cells(2).Value()
 
         Dim Pth As String = "C:\Program Files\"
@@ -451,7 +448,6 @@ Partial Public Class FormMain
 
     Private Sub ViewFileUsingToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewFileUsingToolStripMenuItem.Click
 
-        Dim Col As Integer = DataGridView1.CurrentCell.ColumnIndex
         Dim FullFileName As String = InputFolder & "\" & DataGridView1.CurrentRow.Cells(2).Value()
 
         Try

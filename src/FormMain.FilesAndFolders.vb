@@ -85,15 +85,11 @@ Partial Public Class FormMain
     End Sub
 
     Function DoBlanks(ByVal Txt As String)
-        Dim S$
-        S = Chr(34) & Txt & Chr(34)
-        Return S
+        Return ControlChars.Quote & Txt & ControlChars.Quote
     End Function
 
     Function GetBlanks(ByVal Txt As String)
-        Dim S$
-        S = Txt.Replace(Chr(34), "")
-        Return S
+        Return Txt.Replace(ControlChars.Quote, "")
     End Function
 
 
@@ -137,7 +133,7 @@ Partial Public Class FormMain
         Dim R As Integer
         For R = 0 To Rows - 1
             If DataGridView1.Rows(R).Selected Then
-                DataGridView1.Rows(R).Cells(1).Value = CBool(True)
+                DataGridView1.Rows(R).Cells(1).Value = True
             End If
         Next
         PreviewNewFilename()
@@ -286,7 +282,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub FileOperation()
-        Dim Fil As String, FileE As Boolean, R As Integer
+        Dim FileE As Boolean, R As Integer
         Dim Line As String = ""
         FileE = False
 
@@ -352,7 +348,7 @@ Partial Public Class FormMain
 
             ' Start of the throttle window for Application.DoEvents. The window is counted in
             ' whole seconds.
-            PumpSec = Int(DateTime.Now.Ticks / (10 ^ 7))
+            PumpSec = Int(DateTime.Now.Ticks / TimeSpan.TicksPerSecond)
 
             Application.DoEvents()
 
@@ -388,10 +384,10 @@ Partial Public Class FormMain
                     End Try
                 End If
 
-                NowSec = Int(DateTime.Now.Ticks / (10 ^ 7))
-                ' Ticks are 100 ns, so PumpSec and NowSec are whole seconds. "> 1" pumps the UI only
-                ' after about two seconds, so a Stop click takes effect at the next two-second mark.
-                If NowSec - PumpSec > 1 Then Application.DoEvents() : PumpSec = Int(DateTime.Now.Ticks / (10 ^ 7))
+                NowSec = Int(DateTime.Now.Ticks / TimeSpan.TicksPerSecond)
+                ' PumpSec and NowSec are whole seconds. "> 1" pumps the UI only after about two
+                ' seconds, so a Stop click takes effect at the next two-second mark.
+                If NowSec - PumpSec > 1 Then Application.DoEvents() : PumpSec = Int(DateTime.Now.Ticks / TimeSpan.TicksPerSecond)
 
                 If Not DoingFileOp Then Exit For
             Next R
@@ -454,7 +450,7 @@ Partial Public Class FormMain
         For R = 0 To Rows - 1
             If DataGridView1.Rows(R).Selected Then
                 ' Stores a Boolean; the comparisons elsewhere check the cell against "True".
-                DataGridView1.Rows(R).Cells(1).Value = CBool(SelMarked)
+                DataGridView1.Rows(R).Cells(1).Value = SelMarked
                 Num += 1
             End If
         Next

@@ -122,7 +122,7 @@ Partial Public Class FormMain
         If s <> "" Then
             ' A quoted path loses its first and last characters, which assumes the closing quote
             ' is the final character.
-            If Mid(s, 1, 1) = Chr(34) Then
+            If Mid(s, 1, 1) = ControlChars.Quote Then
                 s = Mid(s, 2, Len(s) - 2)
             End If
             ' The argument is taken as a file, so its containing directory becomes the input
