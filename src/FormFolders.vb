@@ -54,7 +54,7 @@ Public Class FormFolders
         ' Only entries with exactly one "|" are loaded; anything else is ignored.
         If J = 1 Then
             FormMain.InputFolder = SelFolderArray(0)
-            FormMain.TextBoxFiles.Text = SelFolderArray(0)
+            FormMain.TextBoxInputFolder.Text = SelFolderArray(0)
             ' The input folder is recorded and read before the output folder is changed.
             FormMain.UpdateInHist()
             FormMain.ReadFolder()

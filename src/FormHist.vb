@@ -15,7 +15,7 @@ Public Class FormHist
         FormMain.FolderInPos = SelPos
 
         'load the folder
-        FormMain.TextBoxFiles.Text = SelFolder
+        FormMain.TextBoxInputFolder.Text = SelFolder
         FormMain.ReadFolder()
 
         'adjust the back/fwd buttons

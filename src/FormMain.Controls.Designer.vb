@@ -4,7 +4,7 @@ Partial Class FormMain
 
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
-    Friend WithEvents TextBoxFiles As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxInputFolder As System.Windows.Forms.TextBox
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LabelFiles As System.Windows.Forms.Label

@@ -36,7 +36,7 @@ Partial Class FormMain
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog()
-        Me.TextBoxFiles = New System.Windows.Forms.TextBox()
+        Me.TextBoxInputFolder = New System.Windows.Forms.TextBox()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column1 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
@@ -45,8 +45,8 @@ Partial Class FormMain
         Me.Column4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ViewImageWindowButton = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ViewImageButton = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ViewImageFileInWindowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ViewFileUsingDefaultProgramToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.ViewFileUsingExternalProgramToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ViewFileUsingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -297,15 +297,15 @@ Partial Class FormMain
         Me.FolderBrowserDialog1.Description = "Locaton of files to rename, copy or delete"
         Me.FolderBrowserDialog1.ShowNewFolderButton = False
         '
-        'TextBoxFiles
+        'TextBoxInputFolder
         '
-        Me.TextBoxFiles.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.TextBoxInputFolder.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.TextBoxFiles.Location = New System.Drawing.Point(221, 27)
-        Me.TextBoxFiles.Name = "TextBoxFiles"
-        Me.TextBoxFiles.Size = New System.Drawing.Size(831, 23)
-        Me.TextBoxFiles.TabIndex = 2
-        Me.TextBoxFiles.TabStop = False
+        Me.TextBoxInputFolder.Location = New System.Drawing.Point(221, 27)
+        Me.TextBoxInputFolder.Name = "TextBoxInputFolder"
+        Me.TextBoxInputFolder.Size = New System.Drawing.Size(831, 23)
+        Me.TextBoxInputFolder.TabIndex = 2
+        Me.TextBoxInputFolder.TabStop = False
         '
         'DataGridView1
         '
@@ -362,21 +362,21 @@ Partial Class FormMain
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewImageWindowButton, Me.ViewImageButton, Me.ToolStripSeparator5, Me.ViewFileUsingExternalProgramToolStripMenuItem, Me.ViewFileUsingToolStripMenuItem, Me.ToolStripSeparator6, Me.CopyFilenameToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewImageFileInWindowToolStripMenuItem, Me.ViewFileUsingDefaultProgramToolStripMenuItem, Me.ToolStripSeparator5, Me.ViewFileUsingExternalProgramToolStripMenuItem, Me.ViewFileUsingToolStripMenuItem, Me.ToolStripSeparator6, Me.CopyFilenameToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(253, 126)
         '
-        'ViewImageWindowButton
+        'ViewImageFileInWindowToolStripMenuItem
         '
-        Me.ViewImageWindowButton.Name = "ViewImageWindowButton"
-        Me.ViewImageWindowButton.Size = New System.Drawing.Size(252, 22)
-        Me.ViewImageWindowButton.Text = "View image file in window"
+        Me.ViewImageFileInWindowToolStripMenuItem.Name = "ViewImageFileInWindowToolStripMenuItem"
+        Me.ViewImageFileInWindowToolStripMenuItem.Size = New System.Drawing.Size(252, 22)
+        Me.ViewImageFileInWindowToolStripMenuItem.Text = "View image file in window"
         '
-        'ViewImageButton
+        'ViewFileUsingDefaultProgramToolStripMenuItem
         '
-        Me.ViewImageButton.Name = "ViewImageButton"
-        Me.ViewImageButton.Size = New System.Drawing.Size(252, 22)
-        Me.ViewImageButton.Text = "View file using default program"
+        Me.ViewFileUsingDefaultProgramToolStripMenuItem.Name = "ViewFileUsingDefaultProgramToolStripMenuItem"
+        Me.ViewFileUsingDefaultProgramToolStripMenuItem.Size = New System.Drawing.Size(252, 22)
+        Me.ViewFileUsingDefaultProgramToolStripMenuItem.Text = "View file using default program"
         '
         'ToolStripSeparator5
         '
@@ -966,7 +966,7 @@ Partial Class FormMain
         Me.Controls.Add(Me.TextBoxName)
         Me.Controls.Add(Me.LabelFiles)
         Me.Controls.Add(Me.DataGridView1)
-        Me.Controls.Add(Me.TextBoxFiles)
+        Me.Controls.Add(Me.TextBoxInputFolder)
         Me.Controls.Add(Me.MenuStrip1)
         Me.DataBindings.Add(New System.Windows.Forms.Binding("Location", My.MySettings.Default, "MainPos", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

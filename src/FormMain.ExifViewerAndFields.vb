@@ -61,13 +61,13 @@ Partial Public Class FormMain
 
 
 
-    Private Sub TextBoxFiles_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxFiles.KeyUp
+    Private Sub TextBoxInputFolder_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxInputFolder.KeyUp
 
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' The typed folder is recorded and the history list redrawn before the file list is
             ' refreshed.
-            InputFolder = TextBoxFiles.Text
+            InputFolder = TextBoxInputFolder.Text
             UpdateInHist()
             InputFolderHistRefresh()
             RefreshToolStripMenuItem.PerformClick()
@@ -175,7 +175,7 @@ Partial Public Class FormMain
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
 
-        ViewImageWindowButton.PerformClick()
+        ViewImageFileInWindowToolStripMenuItem.PerformClick()
 
     End Sub
 
@@ -194,7 +194,7 @@ Partial Public Class FormMain
             ' grid does not open it.
             If FormImageP.Visible = True Then
                 'show the image if the window is open
-                ViewImageWindowButton.PerformClick()
+                ViewImageFileInWindowToolStripMenuItem.PerformClick()
             End If
         Else
             LabelStatus.Text = ""
@@ -372,7 +372,7 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub ViewImageButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewImageButton.Click
+    Private Sub ViewFileUsingDefaultProgramToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewFileUsingDefaultProgramToolStripMenuItem.Click
 
         Dim FullFileName As String = InputFolder & "\" & DataGridView1.CurrentRow.Cells(2).Value()
         Try
@@ -385,7 +385,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub ViewImageWindowButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewImageWindowButton.Click
+    Private Sub ViewImageFileInWindowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewImageFileInWindowToolStripMenuItem.Click
 
         Dim buffer As Byte()
         Dim FullFileName As String = InputFolder & "\" & DataGridView1.CurrentRow.Cells(2).Value()

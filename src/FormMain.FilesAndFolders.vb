@@ -480,7 +480,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub OpenInputFolder()
-        TextBoxFiles.Text = InputFolder
+        TextBoxInputFolder.Text = InputFolder
         UpdateInHist()
         ReadFolder()
         If OutputFolder = "" Then OutputFolder = InputFolder : TextBoxOutputFolder.Text = OutputFolder : UpdateOutHist()
@@ -513,8 +513,8 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
-        If InputFolder <> TextBoxFiles.Text Then
-            InputFolder = TextBoxFiles.Text
+        If InputFolder <> TextBoxInputFolder.Text Then
+            InputFolder = TextBoxInputFolder.Text
             UpdateInHist()
             InputFolderHistRefresh()
         End If
@@ -531,7 +531,7 @@ Partial Public Class FormMain
         If Folder <> InputFolder Then
 
             InputFolder = Folder
-            TextBoxFiles.Text = InputFolder
+            TextBoxInputFolder.Text = InputFolder
             UpdateInHist()
             ReadFolder()
 
@@ -544,7 +544,7 @@ Partial Public Class FormMain
         Dim i As Integer = FolderInPos - 1
 
         InputFolder = FolderInHist(i)
-        TextBoxFiles.Text = InputFolder
+        TextBoxInputFolder.Text = InputFolder
         FolderInPos = i
         If FolderInPos = 0 Then ButtonInBack.Enabled = False
         ButtonInFwd.Enabled = True
@@ -556,7 +556,7 @@ Partial Public Class FormMain
         Dim i As Integer = FolderInPos + 1
 
         InputFolder = FolderInHist(i)
-        TextBoxFiles.Text = InputFolder
+        TextBoxInputFolder.Text = InputFolder
 
         ' Forward is disabled on reaching the last history index.
         If i = FolderInMaxI Then ButtonInFwd.Enabled = False
@@ -674,7 +674,7 @@ Partial Public Class FormMain
 
     Private Sub InputOutputToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InputOutputToolStripMenuItem.Click
         InputFolder = OutputFolder
-        TextBoxFiles.Text = InputFolder
+        TextBoxInputFolder.Text = InputFolder
         UpdateInHist()
         InputFolderHistRefresh()
         RefreshToolStripMenuItem.PerformClick()
@@ -695,7 +695,7 @@ Partial Public Class FormMain
         InputFolder = OutCur
         OutputFolder = InCur
 
-        TextBoxFiles.Text = InputFolder
+        TextBoxInputFolder.Text = InputFolder
         TextBoxOutputFolder.Text = OutputFolder
 
         ' The input history and list are updated before the output history.

@@ -58,7 +58,7 @@ Partial Public Class FormMain
         FolderOutMaxI = UBound(HistOutArr) - 1
         FolderOutPos = My.Settings.HistOutCur
         InputFolder = My.Settings.InputFolder
-        TextBoxFiles.Text = InputFolder
+        TextBoxInputFolder.Text = InputFolder
         TextBoxFileFilter.Text = My.Settings.FileFilter
         If InputFolder.Length > 0 Then
             ReadFolder()

@@ -119,8 +119,8 @@ Partial Public Class FormMain
     Friend WithEvents RadioButtonSeqAppend As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButtonSeqReplace As System.Windows.Forms.RadioButton
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ViewImageButton As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewImageWindowButton As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewFileUsingDefaultProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewImageFileInWindowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewFileUsingExternalProgramToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator

@@ -6,8 +6,8 @@ Public Class FolderTests
 
     ''' <summary>Types a folder into the input box and ends it with Enter.</summary>
     Private Shared Sub TypeInput(ByVal f As AstroPhotoRename.FormMain, ByVal d As String)
-        f.TextBoxFiles.Text = d
-        Handler(f, "TextBoxFiles_KeyUp", Enter())
+        f.TextBoxInputFolder.Text = d
+        Handler(f, "TextBoxInputFolder_KeyUp", Enter())
     End Sub
 
     Private Shared Function Items(ByVal list As ListBox) As String()
@@ -23,7 +23,7 @@ Public Class FolderTests
                 TypeInput(f, d2)
                 Assert.Equal(New String() {"b.fit"}, Listed(f))
                 f.ButtonInBack.PerformClick()
-                Assert.Equal(d1, f.TextBoxFiles.Text)
+                Assert.Equal(d1, f.TextBoxInputFolder.Text)
                 Assert.Equal(New String() {"a.fit"}, Listed(f))
                 Assert.False(f.ButtonInBack.Enabled)
                 f.ButtonInFwd.PerformClick()
@@ -59,7 +59,7 @@ Public Class FolderTests
                 Dim f = ShowMain(d & "\sub", d & "\sub")
                 Assert.Equal(New String() {"in.fit"}, Listed(f))
                 f.ButtonInUp.PerformClick()
-                Assert.Equal(d, f.TextBoxFiles.Text)
+                Assert.Equal(d, f.TextBoxInputFolder.Text)
                 Assert.Equal(New String() {"top.fit"}, Listed(f))
                 f.ButtonOutUp.PerformClick()
                 Assert.Equal(d, f.TextBoxOutputFolder.Text)
@@ -83,7 +83,7 @@ Public Class FolderTests
                 Dim d1 = Folder("a.fit"), d2 = Folder("b.fit")
                 Dim f = ShowMain(d1, d2)
                 f.SwitchInputAndOutputToolStripMenuItem.PerformClick()
-                Assert.Equal(d2, f.TextBoxFiles.Text)
+                Assert.Equal(d2, f.TextBoxInputFolder.Text)
                 Assert.Equal(d1, f.TextBoxOutputFolder.Text)
                 Assert.Equal(New String() {"b.fit"}, Listed(f))
                 f.OutputInputToolStripMenuItem.PerformClick()
@@ -91,7 +91,7 @@ Public Class FolderTests
                 f.TextBoxOutputFolder.Text = d1
                 Handler(f, "TextBoxOutputFolder_KeyUp", Enter())
                 f.InputOutputToolStripMenuItem.PerformClick()
-                Assert.Equal(d1, f.TextBoxFiles.Text)
+                Assert.Equal(d1, f.TextBoxInputFolder.Text)
                 Assert.Equal(New String() {"a.fit"}, Listed(f))
             End Sub)
     End Sub
@@ -156,7 +156,7 @@ Public Class FolderTests
                 pairs.ButtonRemove.PerformClick()
                 pairs.ListBoxFolders.SelectedIndex = 0
                 Handler(pairs, "ListBoxFolders_DoubleClick")
-                Assert.Equal(d1, f.TextBoxFiles.Text)
+                Assert.Equal(d1, f.TextBoxInputFolder.Text)
                 Assert.Equal(d2, f.TextBoxOutputFolder.Text)
                 Assert.Equal(New String() {"a.fit"}, Listed(f))
                 pairs.Close()

@@ -7,7 +7,7 @@ Public Class StartTests
         Run(Sub()
                 Dim d = Folder("a.fit", "b.fit", "c.jpg")
                 Dim f = ShowMain(d)
-                Assert.Equal(d, f.TextBoxFiles.Text)
+                Assert.Equal(d, f.TextBoxInputFolder.Text)
                 Assert.Equal(New String() {"a.fit", "b.fit", "c.jpg"}, Listed(f))
                 Assert.Equal("3", f.LabelFiles.Text)
             End Sub)
