@@ -144,7 +144,7 @@ Partial Public Class FormMain
         Dim FilExt As String, Num As Integer, Ext As String
         Dim Fil$, NewFil$, SepBeg$
         Dim SepX$, SepCur$
-        Dim Secs As Integer, BegISO As Integer, NumFmt$
+        Dim Secs As Integer, IsoNum As Integer, NumFmt$
 
         SepX = TextBoxSep.Text
         SepBeg = TextBoxSepBegNo.Text
@@ -236,11 +236,11 @@ Partial Public Class FormMain
                         End If
 
                         If IsNumeric(TextBoxIso.Text) Then
-                            BegISO = CInt(TextBoxIso.Text)
+                            IsoNum = CInt(TextBoxIso.Text)
                             ' 800 gives "ISO800"; "0800" gives "ISO00800". The ISO separator is
                             ' used even when Type is empty.
                             NumFmt = "ISO####0" : If Mid(TextBoxIso.Text, 1, 1) = "0" Then NumFmt = "ISO00000"
-                            NewFil = NewFil + SepX + Format(BegISO, NumFmt)
+                            NewFil = NewFil + SepX + Format(IsoNum, NumFmt)
                         Else
                             SepX2 = SepX
                             If TextBoxIso.Text = "" Then SepX2 = ""
